@@ -93,12 +93,11 @@ Public Class _5_install
         End If
 
         'Traitement localisation succes
-        If succes_option = True Then
-            ' Here succes_option is compared with True and False. DoWork tests the same field
-            ' against the strings "1" and "0", so any change to how it is stored has to keep both
-            ' places matching.
+        If succes_option = "1" Then
+            ' Tested against the same strings "1" and "0" as in DoWork. A comparison with True
+            ' and False would throw InvalidCastException for any other value, an unset one too.
             Label8.Text = "Personnalisés"
-        ElseIf succes_option = False Then
+        ElseIf succes_option = "0" Then
             Label8.Text = "Par Défaut"
         End If
 

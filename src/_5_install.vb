@@ -687,8 +687,8 @@ Public Class _5_install
         'delete valve.rc
 
         If IO.File.Exists(path + "\cfg\valve.rc") = True Then
-            ' valve.rc is deleted without a copy in _quasator_backup, unlike every other file this
-            ' method replaces. Its whole content is rebuilt below.
+            ' Its whole content is rebuilt below, so it is copied to _quasator_backup first.
+            IO.File.Copy(path + "\cfg\valve.rc", path + "\_quasator_backup\cfg\valve.rc", True)
             IO.File.Delete(path + "\cfg\valve.rc")
         End If
 

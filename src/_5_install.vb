@@ -18,8 +18,7 @@ Public Class _5_install
 
     ''' <summary>
     ''' RunWorkerAsync returns straight away, so the files are copied on a thread-pool thread while
-    ''' _6_end is shown and this form closes. Nothing in this class waits for the worker or reads
-    ''' its result.
+    ''' this form shows Label2. RunWorkerCompleted shows _6_end once the worker has finished.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The button is disabled before the worker starts. A second RunWorkerAsync call while the
@@ -27,8 +26,21 @@ Public Class _5_install
         Button1.Enabled = False
         Label2.Visible = True
         BackgroundWorker1.RunWorkerAsync()
-        _6_end.Show()
-        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on the UI thread after DoWork. A step that threw leaves its exception in e.Error: the
+    ''' user sees it and stays on this page instead of reaching _6_end.
+    ''' </summary>
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            Label2.Visible = False
+            Button1.Enabled = True
+            MsgBox("L'installation a échoué : " + e.Error.Message, MsgBoxStyle.Critical)
+        Else
+            _6_end.Show()
+            Me.Close()
+        End If
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -108,7 +120,7 @@ Public Class _5_install
     ''' Runs on a worker thread, so it only reads fields and writes files and registry values; it
     ''' never touches controls. Steps run strictly in order. If any step throws, the steps after it
     ''' never run and the registry is not written. BackgroundWorker keeps the exception in the
-    ''' completion event args instead of raising it on the UI thread. Every path is built as path
+    ''' completion event args, which RunWorkerCompleted shows. Every path is built as path
     ''' plus a literal that starts with a backslash, so path is expected without a trailing one:
     ''' path = "D:\game\dod" gives "D:\game\dod\cfg\bind.cfg".
     ''' </summary>

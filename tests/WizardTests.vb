@@ -81,7 +81,21 @@ Public Class WizardTests
         Assert.Equal({"// load the base configuration", "//exec default.cfg"}, valve.Take(2))
         Assert.Equal({"con_enable ""1""", "exec fps.cfg", "exec bind.cfg", "exec userconfig.cfg"}, valve.Skip(valve.Length - 4))
         Assert.Equal("1", Registry.GetValue(Key, "QuasaTor_DoD_HuD_Installed", Nothing))
+        Assert.Equal(path, Registry.GetValue(Key, "DoD_Install_Path", Nothing))
         Assert.Single(Application.OpenForms.OfType(Of _6_end)())
+    End Sub
+
+    <Fact>
+    Public Sub AFailedInstallStaysOnItsPage()
+        ' A file named cfg stands where the first folder is to be created.
+        path = NewGameFolder()
+        WriteOld("cfg")
+        CloseMessageBoxSoon()
+
+        Dim page As _5_install = Install()
+
+        Assert.False(page.IsDisposed)
+        Assert.Empty(Application.OpenForms.OfType(Of _6_end)())
     End Sub
 
     <Fact>
@@ -187,18 +201,18 @@ Public Class WizardTests
         IO.File.WriteAllText(file, "old " & name)
     End Sub
 
-    ' Presses Installer and waits for the worker's last step, the registry values.
-    Private Shared Sub Install()
+    ' Presses Installer and waits until the worker has finished and its completion has run.
+    Private Shared Function Install() As _5_install
         Dim page As New _5_install()
         page.Show()
         page.Button1.PerformClick()
         Dim watch = Diagnostics.Stopwatch.StartNew()
-        Do Until Equals(Registry.GetValue(Key, "DoD_Install_Path", Nothing), path) OrElse watch.Elapsed.TotalSeconds > 60
+        Do While page.BackgroundWorker1.IsBusy AndAlso watch.Elapsed.TotalSeconds < 60
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        Assert.Equal(path, Registry.GetValue(Key, "DoD_Install_Path", Nothing))
-    End Sub
+        Return page
+    End Function
 
     ' MsgBox waits for its OK: a timer on the same thread closes the box once it is open.
     Private Shared Sub CloseMessageBoxSoon()

@@ -112,6 +112,7 @@ Public Class WizardTests
         Assert.DoesNotContain("resource\ClientScheme.res", files)
         Assert.Equal("// placeholder: base_french", Read("resource\dod_french.txt"))
         Assert.Equal("// placeholder: base_english", Read("resource\dod_english.txt"))
+        Assert.Equal(path, Registry.GetValue(Key, "DoD_Install_Path", Nothing))
     End Sub
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ' The pages share the option values and Application.OpenForms: one test at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
